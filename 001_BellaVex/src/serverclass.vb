@@ -46,7 +46,7 @@ Public Class serverclass
             Try
                 Dim networkStream As NetworkStream = clientSocket.GetStream()
                 Dim bytesFrom(10024) As Byte
-                networkStream.Read(bytesFrom, 0, CInt(clientSocket.ReceiveBufferSize))
+                networkStream.Read(bytesFrom, 0, bytesFrom.Length)
                 dataFromClient = System.Text.Encoding.ASCII.GetString(bytesFrom)
                 dataFromClient = dataFromClient.Substring(0, dataFromClient.IndexOf("$"))
                 Dim state As New CurrentState
