@@ -1,0 +1,128 @@
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Text
+Imports Xunit
+
+Public Class ServerFormTests
+    Private Const Config As String = "c:\Remote Station Control\BellaVexConfig.txt"
+
+    <Fact>
+    Public Sub StartsOnItsPortsAndPollsTheBoard()
+        NewFolder()
+        Using board As New TestBoard
+            File.WriteAllText(Config, "7101;" & TestBoard.PortName & ";1;")
+            Using server As New ServerForm
+                server.Show()
+                Assert.True(board.Hears("00"))
+                Assert.Equal("7101", server.txtPort.Text)
+                Assert.Equal(TestBoard.PortName, server.txtComPort.Text)
+                Assert.Equal("Server Started - Serial Port Connected", server.txtStatus.Text)
+                Assert.True(Pump(Function() server.WindowState = FormWindowState.Minimized))
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Each command is answered with the reply the server holds when it arrives: the board's
+    ''' answer to the command before it, or Z when the board said nothing.
+    ''' </summary>
+    <Fact>
+    Public Sub RelaysEachCommandAndServesTheNextStation()
+        NewFolder()
+        Using board As New TestBoard
+            File.WriteAllText(Config, "7102;" & TestBoard.PortName & ";0;")
+            Using server As New ServerForm
+                server.Show()
+                Assert.True(board.Hears("00"))
+                board.Answer("2")
+                Assert.True(Pump(Function() ServerForm.SerialReturnMessage = "2"))
+                Using first As New TcpClient("127.0.0.1", 7102)
+                    Assert.Equal("2", Send(first, "21$"))
+                    Assert.True(board.Hears("0021"))
+                    board.Answer("OK")
+                    Assert.True(Pump(Function() ServerForm.SerialReturnMessage = "OK"))
+                    Assert.Equal("K", Send(first, "01$"))
+                    Assert.True(board.Hears("002101"))
+                    board.Answer("NO")
+                    Assert.True(Pump(Function() ServerForm.SerialReturnMessage = "NO"))
+                End Using
+                Using second As New TcpClient("127.0.0.1", 7102)
+                    Assert.Equal("N", Send(second, "00$"))
+                    Assert.True(board.Hears("00210100"))
+                    Assert.True(Pump(Function() ServerForm.SerialReturnMessage = "Z"))
+                    Assert.Equal("Z", Send(second, "00$"))
+                End Using
+            End Using
+        End Using
+    End Sub
+
+    Private Function Send(ByVal station As TcpClient, ByVal command As String) As String
+        Dim stream As NetworkStream = station.GetStream()
+        Dim bytes As Byte() = Encoding.ASCII.GetBytes(command)
+        stream.Write(bytes, 0, bytes.Length)
+        stream.ReadTimeout = 5000
+        Dim reply(9) As Byte
+        Return Encoding.ASCII.GetString(reply, 0, stream.Read(reply, 0, reply.Length))
+    End Function
+
+    <Fact>
+    Public Sub BadStartShowsItsMessageAndSetupThenEnds()
+        NewFolder()
+        Dim ending As String = "MessageBoxForm" & vbLf & "SetupForm" & vbLf & "MessageBoxForm" & vbLf
+        Assert.Equal(ending, RunToEnd("ServerStarts"))
+        File.WriteAllText(Config, "7103;;0;")
+        Assert.Equal(ending, RunToEnd("ServerStarts"))
+        File.WriteAllText(Config, "7103;/dev/ttyUSBnone;0;")
+        Assert.Equal(ending, RunToEnd("ServerStarts"))
+        Dim other As New TcpListener(IPAddress.Any, 7103)
+        other.Start()
+        Try
+            Using board As New TestBoard
+                File.WriteAllText(Config, "7103;" & TestBoard.PortName & ";0;")
+                Assert.Equal(ending, RunToEnd("ServerStarts"))
+            End Using
+        Finally
+            other.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ExitSetupMenuAndWindowCloseSendTheCloseCommandAndEnd()
+        NewFolder()
+        Using board As New TestBoard
+            File.WriteAllText(Config, "7104;" & TestBoard.PortName & ";0;")
+            Assert.Equal("", RunToEnd("ServerExits"))
+            Assert.Equal("0027", board.Received)
+            Assert.Equal("SetupForm" & vbLf & "MessageBoxForm" & vbLf, RunToEnd("ServerSetupMenu"))
+            Assert.Equal("00270027", board.Received)
+            Assert.Equal("", RunToEnd("ServerWindowCloses"))
+            Assert.Equal("002700270027", board.Received)
+        End Using
+    End Sub
+
+    Public Shared Sub ServerStarts()
+        Dim server As New ServerForm
+        server.Show()
+        Pump(Function() False, 10)
+    End Sub
+
+    Public Shared Sub ServerExits()
+        Dim server As New ServerForm
+        server.Show()
+        server.txtExit.PerformClick()
+    End Sub
+
+    Public Shared Sub ServerSetupMenu()
+        Dim server As New ServerForm
+        server.Show()
+        server.txtSetup.PerformClick()
+    End Sub
+
+    Public Shared Sub ServerWindowCloses()
+        Dim server As New ServerForm
+        server.Show()
+        server.Close()
+    End Sub
+
+End Class
