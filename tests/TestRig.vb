@@ -60,10 +60,16 @@ Public Module TestRig
             closer.Interval = 100
             AddHandler closer.Tick,
                 Sub()
-                    For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso Not closed.Contains(f)).ToArray()
-                        closed.Add(dialog)
-                        Console.WriteLine(dialog.GetType().Name)
-                        dialog.BeginInvoke(New MethodInvoker(Sub() dialog.DialogResult = DialogResult.Cancel))
+                    For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToArray()
+                        If Not closed.Contains(dialog) Then
+                            closed.Add(dialog)
+                            Console.WriteLine(dialog.GetType().Name)
+                        End If
+                        ' Asked again on each tick: a dialog resets its result as its loop starts.
+                        Try
+                            dialog.BeginInvoke(New MethodInvoker(Sub() dialog.DialogResult = DialogResult.Cancel))
+                        Catch ex As InvalidOperationException
+                        End Try
                     Next
                 End Sub
             closer.Start()

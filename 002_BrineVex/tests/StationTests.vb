@@ -151,7 +151,11 @@ Public Class StationTests
         listener.Start()
         Try
             File.WriteAllText(Config, "7202;127.0.0.1;1;Beam;;;;;;;;;;;;;;;1;0;0;0;0;0;0;0;0;0;")
-            Dim drop As Task = Task.Run(Sub() listener.AcceptTcpClient().Close())
+            Dim drop As Task = Task.Run(Sub()
+                                            Using link As TcpClient = listener.AcceptTcpClient()
+                                                link.GetStream().Read(New Byte(2) {}, 0, 3) ' the saved antenna, then the link ends
+                                            End Using
+                                        End Sub)
             Assert.Equal("MessageBoxForm" & vbLf, RunToEnd("StationSendsAfterTheServerLeft"))
             Assert.True(drop.IsCompleted)
         Finally
