@@ -17,12 +17,11 @@ Public Module TestRig
     ''' <summary>
     ''' Makes a new empty folder the current one: the programs keep their config file there.
     ''' </summary>
-    Public Function NewFolder() As String
+    Public Sub NewFolder()
         Dim folder As String = Path.Combine(Path.GetTempPath(), "rsc-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         Environment.CurrentDirectory = folder
-        Return folder
-    End Function
+    End Sub
 
     ''' <summary>
     ''' Pumps messages and DataReceived until the condition holds or the time is up.

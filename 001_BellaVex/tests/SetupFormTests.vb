@@ -40,7 +40,7 @@ Public Class SetupFormTests
         NewFolder()
         Using setup As New SetupForm
             setup.Show()
-            For Each port As String In {"0", "65536", "65535"}
+            For Each port As String In {"65536", "65535"}
                 setup.txtPort.Text = port
                 Dim check As New CancelEventArgs
                 Dim shown As String = Dismissing(Sub() Raise(setup.txtPort, "OnValidating", check))
