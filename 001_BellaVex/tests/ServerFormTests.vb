@@ -12,8 +12,7 @@ Public Class ServerFormTests
         NewFolder()
         Using board As New TestBoard
             File.WriteAllText(Config, "7101;" & TestBoard.PortName & ";1;")
-            Using server As New ServerForm
-                server.Show()
+            Using server As ServerForm = Started()
                 Assert.True(board.Hears("00"))
                 Assert.Equal("7101", server.txtPort.Text)
                 Assert.Equal(TestBoard.PortName, server.txtComPort.Text)
@@ -32,8 +31,7 @@ Public Class ServerFormTests
         NewFolder()
         Using board As New TestBoard
             File.WriteAllText(Config, "7102;" & TestBoard.PortName & ";0;")
-            Using server As New ServerForm
-                server.Show()
+            Using server As ServerForm = Started()
                 Assert.True(board.Hears("00"))
                 board.Answer("2")
                 Assert.True(Pump(Function() ServerForm.SerialReturnMessage = "2"))
@@ -102,27 +100,29 @@ Public Class ServerFormTests
     End Sub
 
     Public Shared Sub ServerStarts()
-        Dim server As New ServerForm
-        server.Show()
+        Started()
         Pump(Function() False, 10)
     End Sub
 
     Public Shared Sub ServerExits()
-        Dim server As New ServerForm
-        server.Show()
-        server.txtExit.PerformClick()
+        Started().txtExit.PerformClick()
     End Sub
 
     Public Shared Sub ServerSetupMenu()
-        Dim server As New ServerForm
-        server.Show()
-        server.txtSetup.PerformClick()
+        Started().txtSetup.PerformClick()
     End Sub
 
     Public Shared Sub ServerWindowCloses()
+        Started().Close()
+    End Sub
+
+    ''' <summary>
+    ''' A new ServerForm, shown, so its Load has run.
+    ''' </summary>
+    Private Shared Function Started() As ServerForm
         Dim server As New ServerForm
         server.Show()
-        server.Close()
-    End Sub
+        Return server
+    End Function
 
 End Class
