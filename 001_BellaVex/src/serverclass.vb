@@ -62,6 +62,7 @@ Public Class serverclass
     End Sub
 
     Public Sub writestream()
+        ServerForm.SerialReturnMessage = ""
         Do
             serialMsg = ServerForm.SerialReturnMessage
         Loop Until serialMsg <> ""
@@ -79,7 +80,6 @@ Public Class serverclass
         Catch ex As Exception
 
         End Try
-        serialMsg = ""
     End Sub
 
 End Class

@@ -23,8 +23,8 @@ Public Class ServerFormTests
     End Sub
 
     ''' <summary>
-    ''' Each command is answered with the reply the server holds when it arrives: the board's
-    ''' answer to the command before it, or Z when the board said nothing.
+    ''' Each command waits for the board's own answer to it, not the one the server holds from
+    ''' before (here the start poll's 2).
     ''' </summary>
     <Fact>
     Public Sub RelaysEachCommandAndServesTheNextStation()
@@ -36,30 +36,29 @@ Public Class ServerFormTests
                 board.Answer("2")
                 Assert.True(Pump(Function() ServerForm.SerialReturnMessage = "2"))
                 Using first As New TcpClient("127.0.0.1", 7102)
-                    Assert.Equal("2", Send(first, "21$"))
-                    Assert.True(board.Hears("0021"))
-                    board.Answer("OK")
-                    Assert.True(Pump(Function() ServerForm.SerialReturnMessage = "OK"))
-                    Assert.Equal("K", Send(first, "01$"))
-                    Assert.True(board.Hears("002101"))
-                    board.Answer("NO")
-                    Assert.True(Pump(Function() ServerForm.SerialReturnMessage = "NO"))
+                    Assert.Equal("1", Relay(first, board, "21", "1"))
+                    Assert.Equal("K", Relay(first, board, "01", "OK"))
                 End Using
                 Using second As New TcpClient("127.0.0.1", 7102)
-                    Assert.Equal("N", Send(second, "00$"))
-                    Assert.True(board.Hears("00210100"))
-                    Assert.True(Pump(Function() ServerForm.SerialReturnMessage = "Z"))
-                    Assert.Equal("Z", Send(second, "00$"))
+                    Assert.Equal("N", Relay(second, board, "22", "NO"))
+                    Assert.Equal("Z", Relay(second, board, "00", Nothing))
                 End Using
             End Using
         End Using
     End Sub
 
-    Private Function Send(ByVal station As TcpClient, ByVal command As String) As String
+    ''' <summary>
+    ''' Sends the command as a station does, has the board answer it once it arrives (or stay
+    ''' silent), and gives back what the server sends the station.
+    ''' </summary>
+    Private Function Relay(ByVal station As TcpClient, ByVal board As TestBoard, ByVal command As String, ByVal answer As String) As String
         Dim stream As NetworkStream = station.GetStream()
-        Dim bytes As Byte() = Encoding.ASCII.GetBytes(command)
+        Dim before As String = board.Received
+        Dim bytes As Byte() = Encoding.ASCII.GetBytes(command & "$")
         stream.Write(bytes, 0, bytes.Length)
-        stream.ReadTimeout = 5000
+        Assert.True(board.Hears(before & command))
+        If answer IsNot Nothing Then board.Answer(answer)
+        Assert.True(Pump(Function() stream.DataAvailable))
         Dim reply(9) As Byte
         Return Encoding.ASCII.GetString(reply, 0, stream.Read(reply, 0, reply.Length))
     End Function
