@@ -1,6 +1,7 @@
-' Helpers shared by both parts' tests: a new folder for each test's config file, a board played
-' on a pseudo-terminal, a loop that pumps the forms' messages and their ports' DataReceived, a
-' closer for the dialogs a test opens, and a child process for the paths that end the program.
+' Helpers shared by both parts' tests: a new folder for each test's config file, a new form shown
+' so that its Load runs, a board played on a pseudo-terminal, a loop that pumps the forms' messages
+' and their ports' DataReceived, a closer for the dialogs a test opens, and a child process for the
+' paths that end the program.
 ' Forms are disposed, never closed: both main forms run End when they close.
 Imports System.Diagnostics
 Imports System.IO
@@ -22,6 +23,15 @@ Public Module TestRig
         Directory.CreateDirectory(folder)
         Environment.CurrentDirectory = folder
     End Sub
+
+    ''' <summary>
+    ''' A new form of the type, shown, so its Load has run.
+    ''' </summary>
+    Public Function Started(Of T As {Form, New})() As T
+        Dim form As New T
+        form.Show()
+        Return form
+    End Function
 
     ''' <summary>
     ''' Pumps messages and DataReceived until the condition holds or the time is up.

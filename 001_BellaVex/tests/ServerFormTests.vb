@@ -12,7 +12,7 @@ Public Class ServerFormTests
         NewFolder()
         Using board As New TestBoard
             File.WriteAllText(Config, "7101;" & TestBoard.PortName & ";1;")
-            Using server As ServerForm = Started()
+            Using server As ServerForm = Started(Of ServerForm)()
                 Assert.True(board.Hears("00"))
                 Assert.Equal("7101", server.txtPort.Text)
                 Assert.Equal(TestBoard.PortName, server.txtComPort.Text)
@@ -31,7 +31,7 @@ Public Class ServerFormTests
         NewFolder()
         Using board As New TestBoard
             File.WriteAllText(Config, "7102;" & TestBoard.PortName & ";0;")
-            Using server As ServerForm = Started()
+            Using server As ServerForm = Started(Of ServerForm)()
                 Assert.True(board.Hears("00"))
                 board.Answer("2")
                 Assert.True(Pump(Function() ServerForm.SerialReturnMessage = "2"))
@@ -99,29 +99,20 @@ Public Class ServerFormTests
     End Sub
 
     Public Shared Sub ServerStarts()
-        Started()
+        Started(Of ServerForm)()
         Pump(Function() False, 10)
     End Sub
 
     Public Shared Sub ServerExits()
-        Started().txtExit.PerformClick()
+        Started(Of ServerForm)().txtExit.PerformClick()
     End Sub
 
     Public Shared Sub ServerSetupMenu()
-        Started().txtSetup.PerformClick()
+        Started(Of ServerForm)().txtSetup.PerformClick()
     End Sub
 
     Public Shared Sub ServerWindowCloses()
-        Started().Close()
+        Started(Of ServerForm)().Close()
     End Sub
-
-    ''' <summary>
-    ''' A new ServerForm, shown, so its Load has run.
-    ''' </summary>
-    Private Shared Function Started() As ServerForm
-        Dim server As New ServerForm
-        server.Show()
-        Return server
-    End Function
 
 End Class

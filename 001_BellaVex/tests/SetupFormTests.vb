@@ -10,8 +10,7 @@ Public Class SetupFormTests
         NewFolder()
         Using board As New TestBoard
             File.WriteAllText(Config, "7010;" & TestBoard.PortName & ";1;")
-            Using setup As New SetupForm
-                setup.Show()
+            Using setup As SetupForm = Started(Of SetupForm)()
                 Assert.Equal("7010", setup.txtPort.Text)
                 Assert.Equal(TestBoard.PortName, setup.cmbPort.Text)
                 Assert.True(setup.YesRadioButton.Checked)
@@ -25,8 +24,7 @@ Public Class SetupFormTests
     <Fact>
     Public Sub WithAFieldMissingSaysSoAndSavesNothing()
         NewFolder()
-        Using setup As New SetupForm
-            setup.Show()
+        Using setup As SetupForm = Started(Of SetupForm)()
             Assert.Equal("", setup.txtPort.Text)
             setup.cmbPort.Text = TestBoard.PortName
             Click(setup.YesRadioButton)
@@ -38,8 +36,7 @@ Public Class SetupFormTests
     <Fact>
     Public Sub RefusesAFirewallPortOutsideOneTo65535()
         NewFolder()
-        Using setup As New SetupForm
-            setup.Show()
+        Using setup As SetupForm = Started(Of SetupForm)()
             For Each port As String In {"65536", "65535"}
                 setup.txtPort.Text = port
                 Dim check As New CancelEventArgs

@@ -10,8 +10,7 @@ Public Class ConfigureFormTests
         Using board As New TestBoard
             Dim serial As String = "7010;127.0.0.1;0;Beam;Dipole;;;;Loop;Amp;;;;;;;Lights;" & TestBoard.PortName & ";6;1;0;0;0;0;0;0;1;0;"
             File.WriteAllText(Config, serial)
-            Using configure As New RemoteStationContConfigure
-                configure.Show()
+            Using configure As RemoteStationContConfigure = Started(Of RemoteStationContConfigure)()
                 Assert.Equal("Dipole", configure.confAnt2.Text)
                 Assert.Equal("Lights", configure.confCont8.Text)
                 Assert.True(configure.antCheckBox6.Checked)
@@ -25,8 +24,7 @@ Public Class ConfigureFormTests
             End Using
             Dim client As String = "7011;127.0.0.1;1;Beam;;;;;;;;;;;;;;;0;0;0;0;0;0;0;0;0;1;"
             File.WriteAllText(Config, client)
-            Using configure As New RemoteStationContConfigure
-                configure.Show()
+            Using configure As RemoteStationContConfigure = Started(Of RemoteStationContConfigure)()
                 Assert.False(configure.cmbPort.Visible)
                 Assert.Equal("127.0.0.1", configure.IPClientTextBox.Text)
                 Assert.Equal("7011", configure.PortClientTextBox.Text)
@@ -39,8 +37,7 @@ Public Class ConfigureFormTests
     <Fact>
     Public Sub StartsFromTheEmptyRecordAndKeepsAllInStepWithTheTicks()
         NewFolder()
-        Using configure As New RemoteStationContConfigure
-            configure.Show()
+        Using configure As RemoteStationContConfigure = Started(Of RemoteStationContConfigure)()
             Assert.True(configure.ctrlCheckBoxAll.Checked)
             Assert.True(configure.antCheckBoxGnd.Checked)
             configure.confCont2.Text = "Tuner"

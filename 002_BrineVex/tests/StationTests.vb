@@ -20,7 +20,7 @@ Public Class StationTests
         NewFolder()
         Using board As New TestBoard
             File.WriteAllText(Config, Serial("3;1;0;1;0;0;0;0;0;1;"))
-            Using station As RemoteStationDTSContBase = Started()
+            Using station As RemoteStationDTSContBase = Started(Of RemoteStationDTSContBase)()
                 Assert.True(board.Hears("17010523"))
                 Assert.Equal("17010523", board.Received)
                 Assert.Equal("Dipole", station.antTextBox2.Text)
@@ -38,7 +38,7 @@ Public Class StationTests
         NewFolder()
         Using board As New TestBoard
             File.WriteAllText(Config, Serial("1;0;0;0;0;0;0;0;0;0;"))
-            Using station As RemoteStationDTSContBase = Started()
+            Using station As RemoteStationDTSContBase = Started(Of RemoteStationDTSContBase)()
                 Assert.True(board.Hears("21"))
                 Click(station.antButton2)
                 Assert.Equal(Color.Blue, station.antButton2.BackColor)
@@ -66,7 +66,7 @@ Public Class StationTests
         NewFolder()
         Using board As New TestBoard
             File.WriteAllText(Config, Serial("1;0;0;0;0;0;0;0;0;1;"))
-            Using station As RemoteStationDTSContBase = Started()
+            Using station As RemoteStationDTSContBase = Started(Of RemoteStationDTSContBase)()
                 Assert.True(board.Hears("1721"))
                 Click(station.ctrlButton2)
                 Assert.Equal(Color.Black, station.ctrlButton2.BackColor)
@@ -95,7 +95,7 @@ Public Class StationTests
         NewFolder()
         Using board As New TestBoard
             File.WriteAllText(Config, Serial("1;0;0;0;0;0;0;0;0;0;"))
-            Using station As RemoteStationDTSContBase = Started()
+            Using station As RemoteStationDTSContBase = Started(Of RemoteStationDTSContBase)()
                 Dim expected As String = "21"
                 Assert.True(board.Hears(expected))
                 For Each reply As String In {"OK", "NO", "NO", "NO", "3", "NO"}
@@ -116,7 +116,7 @@ Public Class StationTests
         listener.Start()
         Try
             File.WriteAllText(Config, "7201;127.0.0.1;1;Beam;Dipole;;;;;Amp;;;;;;;;;2;1;0;0;0;0;0;0;0;0;")
-            Using station As RemoteStationDTSContBase = Started()
+            Using station As RemoteStationDTSContBase = Started(Of RemoteStationDTSContBase)()
                 Using server As TcpClient = listener.AcceptTcpClient()
                     Dim link As NetworkStream = server.GetStream()
                     Dim heard As String = ""
@@ -182,34 +182,25 @@ Public Class StationTests
     End Sub
 
     Public Shared Sub StationStarts()
-        Started()
+        Started(Of RemoteStationDTSContBase)()
     End Sub
 
     Public Shared Sub StationSendsAfterTheServerLeft()
-        Dim station As RemoteStationDTSContBase = Started()
+        Dim station As RemoteStationDTSContBase = Started(Of RemoteStationDTSContBase)()
         Pump(Function() False, 2)
         Click(station.antButton1)
     End Sub
 
     Public Shared Sub StationConfigureMenu()
-        Started().ConfigureToolStripMenuItem.PerformClick()
+        Started(Of RemoteStationDTSContBase)().ConfigureToolStripMenuItem.PerformClick()
     End Sub
 
     Public Shared Sub StationExits()
-        Started().ExitToolStripMenuItem.PerformClick()
+        Started(Of RemoteStationDTSContBase)().ExitToolStripMenuItem.PerformClick()
     End Sub
 
     Public Shared Sub StationWindowCloses()
-        Started().Close()
+        Started(Of RemoteStationDTSContBase)().Close()
     End Sub
-
-    ''' <summary>
-    ''' A new RemoteStationDTSContBase, shown, so its Load has run.
-    ''' </summary>
-    Private Shared Function Started() As RemoteStationDTSContBase
-        Dim station As New RemoteStationDTSContBase
-        station.Show()
-        Return station
-    End Function
 
 End Class
