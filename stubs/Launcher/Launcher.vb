@@ -68,11 +68,14 @@ Public Class DataReceivedPump
             For Each field As FieldInfo In form.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
                 If field.FieldType IsNot GetType(SerialPort) Then Continue For
                 Dim port As SerialPort = CType(field.GetValue(form), SerialPort)
+                Dim pending As Boolean
                 Try
-                    If port IsNot Nothing AndAlso port.IsOpen AndAlso port.BytesToRead > 0 Then Raise.Invoke(port, New Object() {CharsArrived})
+                    pending = port IsNot Nothing AndAlso port.IsOpen AndAlso port.BytesToRead > 0
                 Catch ex As Exception
-                    ' The port closed meanwhile, or the handler failed, as it would on its own thread.
+                    pending = False ' the port closed meanwhile
                 End Try
+                ' A handler's exception is not caught: on the event's own thread it ends the process.
+                If pending Then Raise.Invoke(port, New Object() {CharsArrived})
             Next
         Next
     End Sub
