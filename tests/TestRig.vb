@@ -158,8 +158,8 @@ Public Class TestBoard
         Return Pump(Function() Received.Contains(text), seconds)
     End Function
 
-    Public Sub Answer(ByVal line As String)
-        port.Write(line & vbLf)
+    Public Sub Answer(ByVal line As String, Optional ByVal ending As String = vbLf)
+        port.Write(line & ending)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -39,7 +39,7 @@ Public Class ServerForm
                 'Create variables
                 '
                 number = 1
-                For x = 0 To conffile.Length - 1
+                For x = 0 To Len(conffile) - 1
                     If conffile(x) = ";" Then
                         Select Case number
                             Case 1
@@ -131,7 +131,11 @@ Public Class ServerForm
 
     Private Sub Receiver(sender As System.Object, e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
         msg = ""
-        msg = SerialPort1.ReadLine
+        Try
+            msg = SerialPort1.ReadLine
+        Catch ex As TimeoutException
+            'no line end within the read timeout: nothing to pass on
+        End Try
     End Sub
 
     Private Sub ServerForm_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -166,11 +170,11 @@ Public Class ServerForm
 
     Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         Timer1.Enabled = False
-        If msg = "" Then
-            msg = "Z"
+        Dim reply As String = Threading.Interlocked.Exchange(msg, "")
+        If reply = "" Then
+            reply = "Z"
         End If
-        ServerForm.SerialReturnMessage = msg
-        msg = ""
+        ServerForm.SerialReturnMessage = reply
     End Sub
 
 End Class

@@ -28,7 +28,7 @@ Public Class SetupForm
        
         number = 1
         'Parse out the port number plus startup mode
-        For i = 0 To conffile.Length - 1
+        For i = 0 To Len(conffile) - 1
             ' The file holds one line, "port;serial;startmin;". A field is stored only when its
             ' semicolon is reached, so text after the last semicolon is dropped.
             If conffile.Chars(i) = ";" Then
@@ -89,7 +89,8 @@ Public Class SetupForm
             'Save the combobox and textbox along with if the server should start minimized
             conffile = txtPort.Text & ";" & cmbPort.Text & ";" & startmin & ";"
             ' The whole file is overwritten with no line break, so the single ReadLine at load
-            ' gets the full record back.
+            ' gets the full record back. The folder is made on a first run.
+            Directory.CreateDirectory("c:\Remote Station Control")
             Dim sw As StreamWriter = New StreamWriter("c:\Remote Station Control\BellaVexConfig.txt")
             sw.Write(conffile)
             sw.Close()

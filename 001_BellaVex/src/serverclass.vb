@@ -39,6 +39,7 @@ Public Class serverclass
             If ok = True Then
                 ok = True
             Else
+                clientSocket.Close()
                 clientSocket = serverSocket.AcceptTcpClient
                 ok = True
             End If
@@ -46,8 +47,12 @@ Public Class serverclass
             Try
                 Dim networkStream As NetworkStream = clientSocket.GetStream()
                 Dim bytesFrom(10024) As Byte
-                networkStream.Read(bytesFrom, 0, bytesFrom.Length)
-                dataFromClient = System.Text.Encoding.ASCII.GetString(bytesFrom)
+                Dim bytesRead As Integer
+                dataFromClient = ""
+                Do
+                    bytesRead = networkStream.Read(bytesFrom, 0, bytesFrom.Length)
+                    dataFromClient &= System.Text.Encoding.ASCII.GetString(bytesFrom, 0, bytesRead)
+                Loop Until bytesRead = 0 Or dataFromClient.Contains("$")
                 dataFromClient = dataFromClient.Substring(0, dataFromClient.IndexOf("$"))
                 Dim state As New CurrentState
                 state.datafromClient = dataFromClient

@@ -42,22 +42,28 @@ Public Class ServerFormTests
                 Using second As New TcpClient("127.0.0.1", 7102)
                     Assert.Equal("N", Relay(second, board, "22", "NO"))
                     Assert.Equal("Z", Relay(second, board, "00", Nothing))
+                    Assert.Equal("Z", Relay(second, board, "23", "3", ""))
                 End Using
             End Using
         End Using
     End Sub
 
     ''' <summary>
-    ''' Sends the command as a station does, has the board answer it once it arrives (or stay
-    ''' silent), and gives back what the server sends the station.
+    ''' Sends the command as a station does, though in two pieces as a network may deliver it, has
+    ''' the board answer it once it arrives (or stay silent, or leave its line unended), and gives
+    ''' back what the server sends the station.
     ''' </summary>
-    Private Function Relay(ByVal station As TcpClient, ByVal board As TestBoard, ByVal command As String, ByVal answer As String) As String
+    Private Function Relay(ByVal station As TcpClient, ByVal board As TestBoard, ByVal command As String, ByVal answer As String,
+                           Optional ByVal ending As String = vbLf) As String
         Dim stream As NetworkStream = station.GetStream()
         Dim before As String = board.Received
-        Dim bytes As Byte() = Encoding.ASCII.GetBytes(command & "$")
-        stream.Write(bytes, 0, bytes.Length)
+        For Each piece As String In {command.Substring(0, 1), command.Substring(1) & "$"}
+            Dim bytes As Byte() = Encoding.ASCII.GetBytes(piece)
+            stream.Write(bytes, 0, bytes.Length)
+            Pump(Function() False, 0.2)
+        Next
         Assert.True(board.Hears(before & command))
-        If answer IsNot Nothing Then board.Answer(answer)
+        If answer IsNot Nothing Then board.Answer(answer, ending)
         Assert.True(Pump(Function() stream.DataAvailable))
         Dim reply(9) As Byte
         Return Encoding.ASCII.GetString(reply, 0, stream.Read(reply, 0, reply.Length))

@@ -31,6 +31,12 @@ Public Class SetupFormTests
             Assert.Equal("MessageBoxForm", Dismissing(Sub() Click(setup.btnSave)))
             Assert.False(File.Exists(Config))
         End Using
+        File.WriteAllText(Config, "")
+        Using board As New TestBoard
+            Using setup As SetupForm = Started(Of SetupForm)()
+                Assert.Contains(TestBoard.PortName, setup.cmbPort.Items.Cast(Of String)())
+            End Using
+        End Using
     End Sub
 
     <Fact>
