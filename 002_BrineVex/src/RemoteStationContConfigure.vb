@@ -611,7 +611,7 @@ Public Class RemoteStationContConfigure
     ''' Leaving an antenna choice for ground sets the flag to "0" and forces the ground box on.
     ''' </summary>
     Private Sub antCheckBoxGnd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles antCheckBoxGnd.Click
-        If selectedant <> "0" Then selectedant = "0" : antCheckBoxGnd.Checked = True
+        selectedant = "0" : antCheckBoxGnd.Checked = True
         antCheckBox1.Checked = False
         antCheckBox2.Checked = False
         antCheckBox3.Checked = False
@@ -633,6 +633,7 @@ Public Class RemoteStationContConfigure
         Else
             ctrlCheckBox1.Enabled = False
             ctrlCheckBox1.Checked = False
+            selcont1 = "0"
         End If
         ' Shows "all" once no flag is "1". selcontall itself is not changed here.
         If selcont1 = "0" And selcont2 = "0" And selcont3 = "0" And selcont4 = "0" And selcont5 = "0" And selcont6 = "0" And selcont7 = "0" And selcont8 = "0" Then
@@ -648,6 +649,7 @@ Public Class RemoteStationContConfigure
         Else
             ctrlCheckBox2.Enabled = False
             ctrlCheckBox2.Checked = False
+            selcont2 = "0"
         End If
         If selcont1 = "0" And selcont2 = "0" And selcont3 = "0" And selcont4 = "0" And selcont5 = "0" And selcont6 = "0" And selcont7 = "0" And selcont8 = "0" Then
             ctrlCheckBoxAll.Checked = True
@@ -662,6 +664,7 @@ Public Class RemoteStationContConfigure
         Else
             ctrlCheckBox3.Enabled = False
             ctrlCheckBox3.Checked = False
+            selcont3 = "0"
         End If
         If selcont1 = "0" And selcont2 = "0" And selcont3 = "0" And selcont4 = "0" And selcont5 = "0" And selcont6 = "0" And selcont7 = "0" And selcont8 = "0" Then
             ctrlCheckBoxAll.Checked = True
@@ -676,6 +679,7 @@ Public Class RemoteStationContConfigure
         Else
             ctrlCheckBox4.Enabled = False
             ctrlCheckBox4.Checked = False
+            selcont4 = "0"
         End If
         If selcont1 = "0" And selcont2 = "0" And selcont3 = "0" And selcont4 = "0" And selcont5 = "0" And selcont6 = "0" And selcont7 = "0" And selcont8 = "0" Then
             ctrlCheckBoxAll.Checked = True
@@ -690,6 +694,7 @@ Public Class RemoteStationContConfigure
         Else
             ctrlCheckBox5.Enabled = False
             ctrlCheckBox5.Checked = False
+            selcont5 = "0"
         End If
         If selcont1 = "0" And selcont2 = "0" And selcont3 = "0" And selcont4 = "0" And selcont5 = "0" And selcont6 = "0" And selcont7 = "0" And selcont8 = "0" Then
             ctrlCheckBoxAll.Checked = True
@@ -704,6 +709,7 @@ Public Class RemoteStationContConfigure
         Else
             ctrlCheckBox6.Enabled = False
             ctrlCheckBox6.Checked = False
+            selcont6 = "0"
         End If
         If selcont1 = "0" And selcont2 = "0" And selcont3 = "0" And selcont4 = "0" And selcont5 = "0" And selcont6 = "0" And selcont7 = "0" And selcont8 = "0" Then
             ctrlCheckBoxAll.Checked = True
@@ -718,6 +724,7 @@ Public Class RemoteStationContConfigure
         Else
             ctrlCheckBox7.Enabled = False
             ctrlCheckBox7.Checked = False
+            selcont7 = "0"
         End If
         If selcont1 = "0" And selcont2 = "0" And selcont3 = "0" And selcont4 = "0" And selcont5 = "0" And selcont6 = "0" And selcont7 = "0" And selcont8 = "0" Then
             ctrlCheckBoxAll.Checked = True
@@ -732,6 +739,7 @@ Public Class RemoteStationContConfigure
         Else
             ctrlCheckBox8.Enabled = False
             ctrlCheckBox8.Checked = False
+            selcont8 = "0"
         End If
         If selcont1 = "0" And selcont2 = "0" And selcont3 = "0" And selcont4 = "0" And selcont5 = "0" And selcont6 = "0" And selcont7 = "0" And selcont8 = "0" Then
             ctrlCheckBoxAll.Checked = True
@@ -739,41 +747,47 @@ Public Class RemoteStationContConfigure
     End Sub
 
     ''' <summary>
-    ''' Enables the box on any change, empty text included. selectedant is not changed, so a save
-    ''' still writes the previous antenna number.
+    ''' Enables the box on any change, empty text included. An edited antenna that was picked
+    ''' gives way to ground, as the box is unticked.
     ''' </summary>
     Private Sub confAnt1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles confAnt1.TextChanged
         antCheckBox1.Enabled = True
         antCheckBox1.Checked = False
+        If selectedant = "1" Then selectedant = "0" : antCheckBoxGnd.Checked = True
 
     End Sub
 
     Private Sub confAnt2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles confAnt2.TextChanged
         antCheckBox2.Enabled = True
         antCheckBox2.Checked = False
+        If selectedant = "2" Then selectedant = "0" : antCheckBoxGnd.Checked = True
 
     End Sub
 
     Private Sub confAnt3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles confAnt3.TextChanged
         antCheckBox3.Enabled = True
         antCheckBox3.Checked = False
+        If selectedant = "3" Then selectedant = "0" : antCheckBoxGnd.Checked = True
 
     End Sub
     Private Sub confAnt4_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles confAnt4.TextChanged
         antCheckBox4.Enabled = True
         antCheckBox4.Checked = False
+        If selectedant = "4" Then selectedant = "0" : antCheckBoxGnd.Checked = True
 
     End Sub
 
     Private Sub confAnt5_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles confAnt5.TextChanged
         antCheckBox5.Enabled = True
         antCheckBox5.Checked = False
+        If selectedant = "5" Then selectedant = "0" : antCheckBoxGnd.Checked = True
 
     End Sub
 
     Private Sub confAnt6_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles confAnt6.TextChanged
         antCheckBox6.Enabled = True
         antCheckBox6.Checked = False
+        If selectedant = "6" Then selectedant = "0" : antCheckBoxGnd.Checked = True
 
     End Sub
 
@@ -839,8 +853,9 @@ Public Class RemoteStationContConfigure
                 selcontall &
                 ";"
 
-        ' This overwrites the whole file rather than appending. The folder must already exist, or
-        ' the constructor throws. No newline is written, and load reads only the first line.
+        ' This overwrites the whole file rather than appending, in the folder made here on a first
+        ' run. No newline is written, and load reads only the first line.
+        Directory.CreateDirectory("c:\Remote Station Control")
         cfgWrite = New StreamWriter("c:\Remote Station Control\SOLDAVIOStaDTSContConfig.txt")
         cfgWrite.Write(confFile)
         cfgWrite.Close()

@@ -29,7 +29,7 @@ Partial Public Class RemoteStationDTSContBase
     Dim cont8 As String
     ''' <summary>
     ''' "1" while the all-off row is shown as active. The all-off button sets it, and so does
-    ''' ContAllColor when every output is "0".
+    ''' ContAllColor when every output is "0"; ContAllColor sets it to "0" while any output is on.
     ''' </summary>
     Dim contall As String
     Dim confstr As String
@@ -245,7 +245,8 @@ Partial Public Class RemoteStationDTSContBase
 
         ' Runs after the outputs so the all-off row reflects the loaded cont values.
         ContAllColor()
-        ' Antenna commands are "2" followed by the antenna number; "20" grounds all.
+        ' Antenna commands are "2" followed by the antenna number; "20" grounds all. An unknown
+        ' antenna ("") is asked for with the "00" poll.
         If selectedant = "0" Then cmdwrite = "20"
         If selectedant = "1" Then cmdwrite = "21"
         If selectedant = "2" Then cmdwrite = "22"
@@ -253,6 +254,7 @@ Partial Public Class RemoteStationDTSContBase
         If selectedant = "4" Then cmdwrite = "24"
         If selectedant = "5" Then cmdwrite = "25"
         If selectedant = "6" Then cmdwrite = "26"
+        If selectedant = "" Then cmdwrite = "00"
         PicaxeWrite()
         ' Shows the saved antenna as confirmed. Board replies repaint it later.
         ColorAntennas()
@@ -588,13 +590,13 @@ Partial Public Class RemoteStationDTSContBase
     End Sub
     ''' <summary>
     ''' All eight must be exactly "0" for the all-off row. An empty or unknown state counts as on.
-    ''' contall is only ever set to "1" here.
+    ''' contall is set to "1" or "0" to match.
     ''' </summary>
     Private Sub ContAllColor()
         If cont1 = "0" And cont2 = "0" And cont3 = "0" And cont4 = "0" And cont5 = "0" And cont6 = "0" And cont7 = "0" And cont8 = "0" Then
             ctrlButtonAll.BackColor = Color.Black : ctrlTextBoxAll.ForeColor = Color.Red : ctrlTextBoxAll.Text = "No Controls Selected" : contall = "1"
         Else
-            ctrlTextBoxAll.Text = "Turn Off All Controls?"
+            ctrlTextBoxAll.Text = "Turn Off All Controls?" : contall = "0"
         End If
     End Sub
     ''' <summary>
@@ -611,8 +613,8 @@ Partial Public Class RemoteStationDTSContBase
     ''' inside the Try leads to the configure form and then ends.
     ''' </summary>
     Private Sub StartClient()
-        Dim ip = IPAddress.Parse(IPClient)
         Try
+            Dim ip = IPAddress.Parse(IPClient)
             _Connection = New ConnectionInfo(ip, CInt(Firewallport), AddressOf InvokeAppendOutput)
             _Connection.AwaitData()
         Catch ex As Exception
@@ -662,7 +664,7 @@ Partial Public Class RemoteStationDTSContBase
                 ' Ten retries; the eleventh "Z" ends the program. Nothing further is sent before
                 ' ending.
                 If zcode < 10 Then
-                    zcode = zcode + 1 : txtSerialStatusRpt.Text = "Serial Communications OK" : cmdwrite = "13" : Timer4.Enabled = True
+                    zcode = zcode + 1 : txtSerialStatusRpt.Text = "Serial Communications OK" : cmdwrite = "00" : Timer4.Enabled = True
                 ElseIf zcode = 10 Then
                     txtSerialStatusRpt.Text = "Serial Communications Lost" : txtSerialStatusRpt.Visible = True : txtSerialStatusRpt.ForeColor = Color.Red
                     selectedant = "0" : ColorAntennas() : contall = "1"
@@ -687,7 +689,7 @@ Partial Public Class RemoteStationDTSContBase
                     ' Each retry calls PicaxeWrite, which comes back here while the connection
                     ' stays down. The retries therefore run as nested calls until xcode reaches
                     ' 10.
-                    xcode = xcode + 1 : recmessage = "" : cmdwrite = "13" : PicaxeWrite()
+                    xcode = xcode + 1 : recmessage = "" : cmdwrite = "00" : PicaxeWrite()
                 ElseIf xcode = 10 Then
                     txtSerialStatusRpt.Text = "Serial Communications Lost" : txtSerialStatusRpt.Visible = True : txtSerialStatusRpt.ForeColor = Color.Red
                     selectedant = "0" : ColorAntennas() : contall = "1"

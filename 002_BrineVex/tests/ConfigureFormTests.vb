@@ -55,6 +55,9 @@ Public Class ConfigureFormTests
             configure.PortClientTextBox.Text = "7012"
             Click(configure.confSaveButton)
             Assert.Equal("7012;127.0.0.1;1;;;Vertical;;;;;Tuner;;;;;;;;3;0;1;0;0;0;0;0;0;0;", File.ReadAllText(Config))
+            configure.confCont2.Text = ""
+            Click(configure.confSaveButton)
+            Assert.Equal("7012;127.0.0.1;1;;;Vertical;;;;;;;;;;;;;3;0;0;0;0;0;0;0;0;0;", File.ReadAllText(Config))
         End Using
     End Sub
 

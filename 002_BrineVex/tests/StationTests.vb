@@ -131,7 +131,7 @@ Public Class StationTests
                     Assert.True(Pump(Function() station.antButton1.BackColor = Color.Black))
                     Assert.True(hears("01$22$00$"))
                     link.Write(Encoding.ASCII.GetBytes("Z"), 0, 1)
-                    Assert.True(hears("01$22$00$13$"))
+                    Assert.True(hears("01$22$00$00$"))
                 End Using
             End Using
         Finally
@@ -164,7 +164,8 @@ Public Class StationTests
         Dim ending As String = "MessageBoxForm" & vbLf & "RemoteStationContConfigure" & vbLf & "MessageBoxForm" & vbLf
         Assert.Equal(ending, RunToEnd("StationStarts"))
         For Each record As String In {Serial("1;0;0;0;0;0;0;0;0;0;", ""), Serial("1;0;0;0;0;0;0;0;0;0;", "/dev/ttyUSBnone"),
-                                      "7203;127.0.0.1;1;Beam;;;;;;;;;;;;;;;1;0;0;0;0;0;0;0;0;0;"}
+                                      "7203;127.0.0.1;1;Beam;;;;;;;;;;;;;;;1;0;0;0;0;0;0;0;0;0;",
+                                      "7203;localhost;1;Beam;;;;;;;;;;;;;;;1;0;0;0;0;0;0;0;0;0;"}
             File.WriteAllText(Config, record)
             Assert.Equal(ending, RunToEnd("StationStarts"))
         Next
