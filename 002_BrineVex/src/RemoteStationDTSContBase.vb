@@ -625,10 +625,11 @@ Partial Public Class RemoteStationDTSContBase
         End Try
     End Sub
     ''' <summary>
-    ''' One-shot that fires 1000 ms after a serial write. Serial replies "OK" and "NO" become the
-    ''' one-letter codes ServerMsg matches.
+    ''' Fires 1000 ms after a serial write, and each second after that until a reply has come. Serial
+    ''' replies "OK" and "NO" become the one-letter codes ServerMsg matches.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        If recmessage = "" Then Exit Sub
         Timer1.Enabled = False
         If recmessage = "OK" Then recmessage = "K"
         If recmessage = "NO" Then recmessage = "N"
@@ -738,7 +739,7 @@ Partial Public Class RemoteStationDTSContBase
             Case "6"
                 selectedant = "6" : ColorAntennas() : xcode = 0 : zcode = 0 : DTScom = 0 : txtSerialStatusRpt.Text = "Serial Communications OK" : cmdwrite = "00" : Timer4.Enabled = True
         End Select
-        ' Cleared so that a later tick with no new reply matches no case.
+        ' Cleared so that Timer1 waits for a new reply.
         recmessage = ""
     End Sub
 
