@@ -51,61 +51,61 @@ Public Class RemoteStationContConfigure
             cfgFile = ";;0;;;;;;;;;;;;;;;;;0;0;0;0;0;0;0;0;1;"
         End Try
         'Populate information from Config File
-        Dim procVar As Integer = 1
+        Dim number As Integer = 1
         ' The file is one line of 28 fields, each ending in ";". A field is stored only when its
         ' closing ";" is reached, so any text after the last ";" is dropped. A name that contains
         ' ";" shifts every later field by one.
-        For strDownload = 0 To cfgFile.Length - 1
-            If cfgFile.Chars(strDownload) = ";" Then
+        For i = 0 To cfgFile.Length - 1
+            If cfgFile.Chars(i) = ";" Then
                 ' The case numbers must stay in step with the concatenation order in
                 ' confSaveButton_Click. Fields past the 28th match no case and are ignored.
-                Select Case procVar
+                Select Case number
                     Case 1
                         FirewallPort = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 2
                         IPClient = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
 
                     Case 3
                         clientConfiged = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
 
                     Case 4
                         confAnt1.Text = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 5
                         confAnt2.Text = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 6
                         confAnt3.Text = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 7
                         confAnt4.Text = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 8
                         confAnt5.Text = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 9
                         confAnt6.Text = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
 
                     ' Setting a name here raises its TextChanged handler, which resets that
@@ -114,107 +114,107 @@ Public Class RemoteStationContConfigure
                     Case 10
                         confCont1.Text = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 11
                         confCont2.Text = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 12
                         confCont3.Text = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 13
                         confCont4.Text = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 14
                         confCont5.Text = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 15
                         confCont6.Text = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 16
                         confCont7.Text = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 17
                         confCont8.Text = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 18
                         comfPort = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 19
                         selectedant = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
 
                     Case 20
                         selcont1 = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
 
                     Case 21
                         selcont2 = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 22
                         selcont3 = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 23
                         selcont4 = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 24
                         selcont5 = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 25
                         selcont6 = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 26
                         selcont7 = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 27
                         selcont8 = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                     Case 28
                         selcontall = confstr
                         confstr = ""
-                        procVar = procVar + 1
+                        number = number + 1
 
                 End Select
             Else
                 ' confstr starts as Nothing. VB concatenation treats Nothing as an empty string,
                 ' so the first field needs no setup.
-                confstr = confstr + cfgFile.Chars(strDownload)
+                confstr = confstr + cfgFile.Chars(i)
             End If
-        Next strDownload
+        Next i
         'Populate ComboBox
         myPort = IO.Ports.SerialPort.GetPortNames()
 
