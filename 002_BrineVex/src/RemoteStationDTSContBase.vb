@@ -62,7 +62,7 @@ Partial Public Class RemoteStationDTSContBase
     Public tcpListener As New TcpListener(CInt(Firewallport))
     Private client As TcpClient
     Private Const BYTES_TO_READ As Integer = 255
-    Private readBuffer(255) As Byte
+    Private readBuffer(BYTES_TO_READ) As Byte
     Dim writCount As Integer = 0
     ''' <summary>
     ''' Latest reply code. Receiver writes it from the serial port's event thread. ServerMsg reads
